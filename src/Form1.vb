@@ -147,7 +147,7 @@ Public Class Form1
         For Each row As String In lbLista.Items
             radText &= row.ToString & vbNewLine
         Next
-        PrintLine(fileNum, radText)
+        Print(fileNum, radText)
 
         FileClose(fileNum)
 
