@@ -27,6 +27,7 @@ Public Class Form1
 
         End If
         lbLista.Items.Add(rad)
+        LbAntaliLista.Text = "Antal i lista: " & Str(lbLista.Items.Count)
 
         tbEID.Text = ""
         tbEID.Focus()
@@ -62,7 +63,7 @@ Public Class Form1
 
 
         ' Read data from file.
-        Do While EOF(1) = False
+        Do While EOF(fileNum) = False
             strTextLine = LineInput(fileNum)
 
             lbLista.Items.Add(strTextLine)

@@ -113,6 +113,7 @@ Public Class Form1Tests
         Click("BtnVikt")
         Assert.Equal({"Land;PPN;Individnr;Kontrollsiffra;Vikt;Enhet", "SE;123456;7890;1;450;kg", "SE;123456;7890;1;450;kg",
                       "Land;PPN;Individnr;Vikt;Enhet", "SE;123456;78901;450;kg"}, Rows())
+        Assert.Equal("Antal i lista:  5", Count())
     End Sub
 
     <Fact>
