@@ -156,10 +156,9 @@ Public Class Form1
     End Sub
 
     Private Sub BtnRensa_Click(sender As Object, e As EventArgs) Handles BtnRensa.Click
-        Dim msg As String
-        ' Style 4 shows Yes and No buttons; only Yes clears the list, which leaves files saved
-        ' earlier untouched.
-        msg = MsgBox("Tidigare sparad lista påverkas inte. Vill du rensa listan?", 4)
+        Dim msg As MsgBoxResult
+        ' Only Yes clears the list, which leaves files saved earlier untouched.
+        msg = MsgBox("Tidigare sparad lista påverkas inte. Vill du rensa listan?", vbYesNo)
         If msg = vbYes Then
             lbLista.Items.Clear()
         End If
