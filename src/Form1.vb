@@ -146,7 +146,7 @@ Public Class Form1
 
 
         For Each row As String In lbLista.Items
-            radText &= row.ToString & vbNewLine
+            radText &= row & vbNewLine
         Next
         Print(fileNum, radText)
 
